@@ -108,8 +108,8 @@ Partial Class vehiclesForm
         '
         'VehicleBindingSource
         '
-        Me.VehicleBindingSource.DataMember = "Vehicle_FK00"
         Me.VehicleBindingSource.DataSource = Me.CarSizeBindingSource
+        Me.VehicleBindingSource.DataMember = "Vehicle_FK00"
         '
         'VehicleTableAdapter
         '

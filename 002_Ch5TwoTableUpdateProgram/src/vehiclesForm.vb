@@ -44,8 +44,12 @@ Public Class vehiclesForm
     Private Sub vehiclesForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The vehicle grid is bound through the Vehicle_FK00 relation of the car size binding, so
         ' it lists only the current size's vehicles.
+        ' The grid is bound again after the fill: Mono's grid finds its columns' fields only when
+        ' it is bound, and would start a new row while the vehicles come in.
+        Me.VehicleDataGridView.DataSource = Nothing
         Me.CarSizeTableAdapter.Fill(Me.CarsDataSet.CarSize)
         Me.VehicleTableAdapter.Fill(Me.CarsDataSet.Vehicle)
+        Me.VehicleDataGridView.DataSource = Me.VehicleBindingSource
     End Sub
     ''' <summary>
     ''' The combo box is left out here; its input is set in readyComboBoxBinding.
@@ -72,12 +76,12 @@ Public Class vehiclesForm
             ' picking another code moves to that record instead of overwriting the current row's
             ' SizeCode; in add or edit mode the typed code is written to the row when the control
             ' validates.
-            SizeCodeComboBox.DataBindings.Item("text").DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
+            SizeCodeComboBox.DataBindings.Item("Text").DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
             SizeCodeComboBox.DropDownStyle = ComboBoxStyle.Simple
         Else
             'to show auto insertion, set the ComboBox.Text property to never update
             'the data source (databind must be to the text property not the selectedValue property)
-            SizeCodeComboBox.DataBindings.Item("text").DataSourceUpdateMode = DataSourceUpdateMode.Never
+            SizeCodeComboBox.DataBindings.Item("Text").DataSourceUpdateMode = DataSourceUpdateMode.Never
             SizeCodeComboBox.DropDownStyle = ComboBoxStyle.DropDown
         End If
     End Sub
