@@ -125,6 +125,7 @@ Public Class vehiclesForm
             Me.addSaveButton.Text = "&Add"
             Me.editButton.Enabled = True
             Me.deleteCancelButton.Text = "&Delete"
+            CarSizeBindingSource_PositionChanged(sender, e)     'Mono tells no position change when a new record is dropped
         End If
 
     End Sub
@@ -133,6 +134,7 @@ Public Class vehiclesForm
 
         'switch the write status of the combobox and text boxes
         Me.editBoolean = True
+        CType(Me.CarSizeBindingSource.Current, DataRowView).BeginEdit()    'so that Cancel can restore the old values under Mono
         readyComboBoxBinding()
         offReadOnly()
 
@@ -157,6 +159,7 @@ Public Class vehiclesForm
 
             ' The new row stays pending until EndEdit on save or CancelEdit on cancel.
             Me.CarSizeBindingSource.AddNew()        'add new record to CarSize table
+            Me.CarSizeBindingSource.MoveLast()      'Mono's AddNew does not move to the new record
             Me.editButton.Enabled = False
             Me.deleteCancelButton.Text = "&Cancel"
             Me.addSaveButton.Text = "&Save"
@@ -189,6 +192,16 @@ Public Class vehiclesForm
             ' Position is zero based, so position 0 of 5 rows shows "Record 1 of 5".
             Me.recordLabel.Text = "Record " & (.Position + 1).ToString & " of " & .Count.ToString
         End With
+    End Sub
+
+    ' Mono's grid fails when the vehicle list changes under its new row, so the new row is taken
+    ' away while another car size becomes current, and given back once its vehicles are listed.
+    Private Sub CarSizeBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CarSizeBindingSource.CurrentChanged
+        Me.VehicleDataGridView.AllowUserToAddRows = False
+    End Sub
+
+    Private Sub VehicleBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles VehicleBindingSource.ListChanged
+        Me.VehicleDataGridView.AllowUserToAddRows = True
     End Sub
 
     Private Sub saveAllChanges()

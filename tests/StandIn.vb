@@ -1,0 +1,47 @@
+''' <summary>
+''' Starts the SQL Server stand-in (stubs/SqlServer) on a fresh data file for the test run, and
+''' seeds it before each test: two car sizes, a vehicle for each.
+''' </summary>
+Public Class StandIn
+    Implements IDisposable
+
+    Private ReadOnly dataFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".db")
+    Private ReadOnly server As Process
+
+    Public Sub New()
+        Dim start As New ProcessStartInfo("mono", "SqlServer.exe """ & dataFile & """ Cars.sql")
+        start.UseShellExecute = False
+        start.RedirectStandardOutput = True
+        start.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
+        server = Process.Start(start)
+        server.StandardOutput.ReadLine()        ' "Listening on ..."
+    End Sub
+
+    Public Shared Sub Seed()
+        Query("DELETE FROM dbo.Vehicle; DELETE FROM dbo.CarSize;" &
+              "INSERT INTO dbo.CarSize VALUES ('Compact', 'C', 20.5, 0.1), ('Full', 'F', 30, 0.15);" &
+              "INSERT INTO dbo.Vehicle VALUES ('V1', 'Ford', 'Focus', 'C'), ('V2', 'Chevy', 'Impala', 'F')")
+    End Sub
+
+    ''' <summary>
+    ''' Runs SQL on the stand-in through the program's connection string; returns its rows.
+    ''' </summary>
+    Public Shared Function Query(ByVal sql As String) As DataTable
+        Dim table As New DataTable()
+        Using adapter As New SqlClient.SqlDataAdapter(sql, Global.Ch5_Two_Table_Update_Program.My.MySettings.Default.CarsConnectionString)
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Kill()
+        server.WaitForExit()
+        IO.File.Delete(dataFile)
+    End Sub
+End Class
+
+<CollectionDefinition("Database")>
+Public Class DatabaseCollection
+    Implements ICollectionFixture(Of StandIn)
+End Class
