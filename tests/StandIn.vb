@@ -8,7 +8,24 @@ Public Class StandIn
     Private ReadOnly dataFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".db")
     Private ReadOnly server As Process
 
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
+    End Function
+
+    <Runtime.InteropServices.DllImport("libX11.so.6")>
+    Private Shared Function XCloseDisplay(ByVal display As IntPtr) As Integer
+    End Function
+
     Public Sub New()
+        ' The display now and then refuses a connection right after a build: wait until it takes one.
+        For attempt As Integer = 1 To 50
+            Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+            If display <> IntPtr.Zero Then
+                XCloseDisplay(display)
+                Exit For
+            End If
+            Threading.Thread.Sleep(100)
+        Next
         Dim start As New ProcessStartInfo("mono", "SqlServer.exe """ & dataFile & """ Cars.sql")
         start.UseShellExecute = False
         start.RedirectStandardOutput = True

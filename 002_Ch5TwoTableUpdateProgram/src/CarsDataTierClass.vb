@@ -18,7 +18,7 @@ Public Class CarsDataTierClass
                 .aCarsDataSet = New CarsDataSet()
 
                 ' set up dataset relation
-                .aCarSizetoVehicleRelation = .aCarsDataSet.Relations("CarSizeToVehiclesRelation")
+                .aCarSizetoVehicleRelation = .aCarsDataSet.Relations("Vehicle_FK00")
 
                 ' fill dataset
                 .aCarSizeTableAdapter.Fill(.aCarsDataSet.CarSize)

@@ -195,13 +195,27 @@ Public Class vehiclesForm
     End Sub
 
     ' Mono's grid fails when the vehicle list changes under its new row, so the new row is taken
-    ' away while another car size becomes current, and given back once its vehicles are listed.
-    Private Sub CarSizeBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CarSizeBindingSource.CurrentChanged
+    ' away while another car size becomes current or a vehicle is added, and given back once the
+    ' vehicle list has changed.
+    Private Sub CarSizeBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CarSizeBindingSource.CurrentChanged, VehicleBindingSource.AddingNew
         Me.VehicleDataGridView.AllowUserToAddRows = False
     End Sub
 
     Private Sub VehicleBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles VehicleBindingSource.ListChanged
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded And Me.VehicleDataGridView.AllowUserToAddRows Then
+            Me.VehicleDataGridView.Rows.RemoveAt(Me.VehicleDataGridView.NewRowIndex - 1)   'Mono's grid lists an ended new vehicle twice
+        End If
         Me.VehicleDataGridView.AllowUserToAddRows = True
+    End Sub
+
+    ' A new vehicle left without an Inv_ID is dropped, as Mono's grid does not drop it itself.
+    Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
+        If e.RowIndex >= Me.VehicleBindingSource.Count Or e.RowIndex = Me.VehicleDataGridView.NewRowIndex Then Exit Sub
+        Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
+        If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then
+            Me.VehicleDataGridView.AllowUserToAddRows = False
+            Me.VehicleBindingSource.CancelEdit()
+        End If
     End Sub
 
     Private Sub saveAllChanges()
