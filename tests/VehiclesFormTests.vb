@@ -179,19 +179,20 @@ Public Class VehiclesFormTests
         Assert.Equal("Fiesta", form.CarsDataSet.Vehicle.FindByInv_ID("V1").Model)
         Assert.Equal({"V1", "V9"}, GridIds())
 
-        form.VehicleDataGridView.Rows(0).Selected = True
-        GetType(DataGridView).GetMethod("ProcessDeleteKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.VehicleDataGridView, New Object() {Keys.Delete})
-        Assert.Equal(DataRowState.Deleted, form.CarsDataSet.Vehicle.Rows(0).RowState)
-        Assert.Equal({"V9"}, GridIds())
+        form.VehicleDataGridView.Rows(1).Selected = True
+        PressKey(form.VehicleDataGridView, Keys.Delete)
+        Assert.Null(form.CarsDataSet.Vehicle.FindByInv_ID("V9"))
+        Assert.Equal({"V1"}, GridIds())
     End Sub
 
     <Fact>
-    Public Sub VehiclesGrid_ANewRowLeftEmptyIsDropped()
-        form.VehicleDataGridView.Focus()
-        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(0)
+    Public Sub VehiclesGrid_NewRowsFollowOneAnotherAndAnEmptyOneIsDropped()
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V8")
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V9")
+        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(1)
         form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(0).Cells(0)
-        Assert.Equal(2, form.CarsDataSet.Vehicle.Count)
-        Assert.Equal({"V1"}, GridIds())
+        Assert.Equal({"V1", "V8", "V9"}, GridIds())
+        Assert.Equal({"V1", "V2", "V8", "V9"}, (From vehicle As CarsDataSet.VehicleRow In form.CarsDataSet.Vehicle Select vehicle.Inv_ID).ToArray())
     End Sub
 
     <Fact>

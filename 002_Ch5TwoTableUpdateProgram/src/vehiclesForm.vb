@@ -208,14 +208,26 @@ Public Class vehiclesForm
         Me.VehicleDataGridView.AllowUserToAddRows = True
     End Sub
 
-    ' A new vehicle left without an Inv_ID is dropped, as Mono's grid does not drop it itself.
+    ' A new vehicle that the grid leaves is ended, or dropped when it has no Inv_ID, as Mono's grid
+    ' does neither itself; and the last vehicle is made current before the grid moves on, so that
+    ' moving to the new row does not move to another vehicle on the way.
     Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
-        If e.RowIndex >= Me.VehicleBindingSource.Count Or e.RowIndex = Me.VehicleDataGridView.NewRowIndex Then Exit Sub
-        Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
-        If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then
-            Me.VehicleDataGridView.AllowUserToAddRows = False
-            Me.VehicleBindingSource.CancelEdit()
+        If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> Me.VehicleDataGridView.NewRowIndex Then
+            Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
+            If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then
+                Me.VehicleDataGridView.AllowUserToAddRows = False
+                Me.VehicleBindingSource.CancelEdit()
+            ElseIf vehicle.IsNew Then
+                Me.VehicleBindingSource.EndEdit()
+            End If
         End If
+        If Me.VehicleDataGridView.ContainsFocus Then Me.VehicleBindingSource.MoveLast()
+    End Sub
+
+    ' Mono's grid moves onto its new row when the last vehicle is deleted: the new row is taken away
+    ' while the Delete key deletes the selected vehicles.
+    Private Sub VehicleDataGridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles VehicleDataGridView.KeyDown
+        If e.KeyData = Keys.Delete And Me.VehicleDataGridView.SelectedRows.Count > 0 Then Me.VehicleDataGridView.AllowUserToAddRows = False
     End Sub
 
     Private Sub saveAllChanges()
