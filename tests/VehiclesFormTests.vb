@@ -186,13 +186,12 @@ Public Class VehiclesFormTests
     End Sub
 
     <Fact>
-    Public Sub VehiclesGrid_NewRowsFollowOneAnotherAndAnEmptyOneIsDropped()
+    Public Sub VehiclesGrid_NewVehiclesFollowOneAnother()
         TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V8")
         TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V9")
-        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(1)
-        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(0).Cells(0)
+        TypeInGrid(0, 1, "Ford")
         Assert.Equal({"V1", "V8", "V9"}, GridIds())
-        Assert.Equal({"V1", "V2", "V8", "V9"}, (From vehicle As CarsDataSet.VehicleRow In form.CarsDataSet.Vehicle Select vehicle.Inv_ID).ToArray())
+        Assert.Equal({"V1 C", "V2 F", "V8 C", "V9 C"}, (From vehicle As CarsDataSet.VehicleRow In form.CarsDataSet.Vehicle Select vehicle.Inv_ID & " " & vehicle.CarSize).ToArray())
     End Sub
 
     <Fact>

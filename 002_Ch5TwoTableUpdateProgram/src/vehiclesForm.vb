@@ -212,16 +212,29 @@ Public Class vehiclesForm
     ' does neither itself; and the last vehicle is made current before the grid moves on, so that
     ' moving to the new row does not move to another vehicle on the way.
     Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
-        If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> Me.VehicleDataGridView.NewRowIndex Then
+        Dim grid As DataGridView = Me.VehicleDataGridView
+        If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> grid.NewRowIndex Then
             Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
-            If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then
-                Me.VehicleDataGridView.AllowUserToAddRows = False
+            Dim mouse As System.Drawing.Point = grid.PointToClient(Control.MousePosition)
+            Dim clickAbove As Boolean = Control.MouseButtons <> MouseButtons.None AndAlso grid.HitTest(mouse.X, mouse.Y).RowIndex < e.RowIndex
+            If Not vehicle.IsNew Then
+            ElseIf Not IsDBNull(vehicle("Inv_ID")) Then
+                If clickAbove Or Control.MouseButtons = MouseButtons.None Then Me.VehicleBindingSource.EndEdit()
+            ElseIf clickAbove And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
+                grid.AllowUserToAddRows = False
                 Me.VehicleBindingSource.CancelEdit()
-            ElseIf vehicle.IsNew Then
-                Me.VehicleBindingSource.EndEdit()
             End If
         End If
-        If Me.VehicleDataGridView.ContainsFocus Then Me.VehicleBindingSource.MoveLast()
+        If grid.ContainsFocus Then Me.VehicleBindingSource.MoveLast()
+    End Sub
+
+    Private Sub VehicleDataGridView_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowEnter
+        If e.RowIndex <> Me.VehicleDataGridView.NewRowIndex Or e.RowIndex = 0 Or e.RowIndex > Me.VehicleBindingSource.Count Then Exit Sub
+        Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex - 1), DataRowView)
+        If Not vehicle.IsNew Then
+        ElseIf IsDBNull(vehicle("Inv_ID")) And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
+            vehicle.CancelEdit()
+        End If
     End Sub
 
     ' Mono's grid moves onto its new row when the last vehicle is deleted: the new row is taken away
