@@ -31,7 +31,7 @@ Public Class StandIn
         start.RedirectStandardOutput = True
         start.WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory
         server = Process.Start(start)
-        server.StandardOutput.ReadLine()        ' "Listening on ..."
+        If server.StandardOutput.ReadLine() Is Nothing Then Throw New InvalidOperationException("The SQL Server stand-in did not start.")
     End Sub
 
     Public Shared Sub Seed()

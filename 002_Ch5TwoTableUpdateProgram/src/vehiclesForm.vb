@@ -208,9 +208,11 @@ Public Class vehiclesForm
         Me.VehicleDataGridView.AllowUserToAddRows = True
     End Sub
 
-    ' A new vehicle that the grid leaves is ended, or dropped when it has no Inv_ID, as Mono's grid
-    ' does neither itself; and the last vehicle is made current before the grid moves on, so that
-    ' moving to the new row does not move to another vehicle on the way.
+    ' Mono's grid neither ends nor drops a new vehicle itself. When the grid leaves a new vehicle
+    ' that has its Inv_ID, it is ended, unless a click keeps to it or goes below it; an empty one
+    ' is dropped when a click goes above it, or when the grid moves on to its new row. The last
+    ' vehicle is made current before the grid moves on, so that moving to the new row moves to no
+    ' other vehicle on the way.
     Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
         Dim grid As DataGridView = Me.VehicleDataGridView
         If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> grid.NewRowIndex Then
@@ -229,11 +231,11 @@ Public Class vehiclesForm
     End Sub
 
     Private Sub VehicleDataGridView_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowEnter
-        If e.RowIndex <> Me.VehicleDataGridView.NewRowIndex Or e.RowIndex = 0 Or e.RowIndex > Me.VehicleBindingSource.Count Then Exit Sub
-        Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex - 1), DataRowView)
-        If Not vehicle.IsNew Then
-        ElseIf IsDBNull(vehicle("Inv_ID")) And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
-            vehicle.CancelEdit()
+        If e.RowIndex = Me.VehicleDataGridView.NewRowIndex And e.RowIndex > 0 And e.RowIndex <= Me.VehicleBindingSource.Count Then
+            Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex - 1), DataRowView)
+            If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
+                vehicle.CancelEdit()
+            End If
         End If
     End Sub
 
