@@ -252,7 +252,12 @@ Public Class VehiclesFormTests
     End Sub
 
     <Fact>
-    Public Sub SaveOnClosing_NoChangesAsksNothing()
+    Public Sub SaveOnClosing_BrowsingIsNoChangeAndAsksNothing()
+        form.SizeTextBox.Focus()
+        form.SizeCodeComboBox.Focus()
+        form.SizeCodeComboBox.SelectedIndex = 1
+        form.DailyRateTextBox.Focus()
+        form.SizeCodeComboBox.Focus()
         Using answer As New MessageBoxAnswer("Yes")
             form.Close()
             Assert.Empty(answer.Captions)

@@ -26,6 +26,12 @@ Public Class vehiclesForm
         'and makes a call to a method saveAllChanges() to save all changes to both tables
         Dim result As DialogResult
 
+        ' Mono's bindings write unchanged values back when a field loses the focus: a car size whose
+        ' values are all as they were is no change.
+        For Each size As DataRow In Me.CarsDataSet.CarSize.Select("", "", DataViewRowState.ModifiedCurrent)
+            If Enumerable.Range(0, size.ItemArray.Length).All(Function(i) size(i).Equals(size(i, DataRowVersion.Original))) Then size.AcceptChanges()
+        Next
+
         'check for changes to the DataSet
         If Me.CarsDataSet.HasChanges Then
             'prompt to save data
