@@ -7,10 +7,6 @@ Public Class CarsDataTierClassTests
         StandIn.Seed()
     End Sub
 
-    Private Shared Function Rows(ByVal sql As String) As String()
-        Return (From row As DataRow In StandIn.Query(sql).Rows Select String.Join(" ", row.ItemArray)).ToArray()
-    End Function
-
     <Fact>
     Public Sub NewFillsTheDataSetAndUpdateDataSetWritesItsChangesInOrder()
         Dim tier As New CarsDataTierClass()
@@ -23,8 +19,8 @@ Public Class CarsDataTierClassTests
         Dim mid As CarsDataSet.CarSizeRow = data.CarSize.AddCarSizeRow("Mid", "M", 25, 0.12)
         data.Vehicle.AddVehicleRow("V9", "Kia", "Rio", mid)
         tier.UpdateDataSet(data)
-        Assert.Equal({"Compact C", "Mid M"}, Rows("SELECT Size, SizeCode FROM dbo.CarSize ORDER BY SizeCode"))
-        Assert.Equal({"V1 C", "V9 M"}, Rows("SELECT Inv_ID, CarSize FROM dbo.Vehicle ORDER BY Inv_ID"))
+        Assert.Equal({"Compact C", "Mid M"}, StandIn.Rows("SELECT Size, SizeCode FROM dbo.CarSize ORDER BY SizeCode"))
+        Assert.Equal({"V1 C", "V9 M"}, StandIn.Rows("SELECT Inv_ID, CarSize FROM dbo.Vehicle ORDER BY Inv_ID"))
     End Sub
 
     <Fact>
@@ -37,6 +33,6 @@ Public Class CarsDataTierClassTests
             tier.UpdateDataSet(data)
             Assert.Contains("Concurrency violation", answer.Texts.Single())
         End Using
-        Assert.Equal({"99"}, Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
+        Assert.Equal({"99"}, StandIn.Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
     End Sub
 End Class

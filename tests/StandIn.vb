@@ -51,6 +51,13 @@ Public Class StandIn
         Return table
     End Function
 
+    ''' <summary>
+    ''' The rows that the SQL reads from the stand-in, each as its values joined by spaces.
+    ''' </summary>
+    Public Shared Function Rows(ByVal sql As String) As String()
+        Return (From row As DataRow In Query(sql).Rows Select String.Join(" ", row.ItemArray)).ToArray()
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         server.Kill()
         server.WaitForExit()

@@ -58,13 +58,6 @@ Public Class VehiclesFormTests
             form.addSaveButton.Text = "&Save" AndAlso form.deleteCancelButton.Text = "&Cancel"
     End Function
 
-    ''' <summary>
-    ''' The rows that the SQL reads from the database, each as its values joined by spaces.
-    ''' </summary>
-    Private Shared Function Rows(ByVal sql As String) As String()
-        Return (From row As DataRow In StandIn.Query(sql).Rows Select String.Join(" ", row.ItemArray)).ToArray()
-    End Function
-
     <Fact>
     Public Sub Start_OpensTheVehiclesWindowOnTheFirstCarSize()
         Dim shown As String = Nothing
@@ -206,8 +199,8 @@ Public Class VehiclesFormTests
             Assert.Equal({"Do you wish to save your changes?"}, answer.Texts)
         End Using
         Assert.False(form.CarsDataSet.HasChanges)
-        Assert.Equal({"21"}, Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
-        Assert.Equal({"Fiesta"}, Rows("SELECT Model FROM dbo.Vehicle WHERE Inv_ID = 'V1'"))
+        Assert.Equal({"21"}, StandIn.Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
+        Assert.Equal({"Fiesta"}, StandIn.Rows("SELECT Model FROM dbo.Vehicle WHERE Inv_ID = 'V1'"))
     End Sub
 
     <Fact>
@@ -227,8 +220,8 @@ Public Class VehiclesFormTests
             form.Close()
             Assert.Equal({"Save on Closing"}, answer.Captions)
         End Using
-        Assert.Equal({"C", "M"}, Rows("SELECT SizeCode FROM dbo.CarSize ORDER BY SizeCode"))
-        Assert.Equal({"V1 C", "V9 M"}, Rows("SELECT Inv_ID, CarSize FROM dbo.Vehicle ORDER BY Inv_ID"))
+        Assert.Equal({"C", "M"}, StandIn.Rows("SELECT SizeCode FROM dbo.CarSize ORDER BY SizeCode"))
+        Assert.Equal({"V1 C", "V9 M"}, StandIn.Rows("SELECT Inv_ID, CarSize FROM dbo.Vehicle ORDER BY Inv_ID"))
     End Sub
 
     <Fact>
@@ -248,7 +241,7 @@ Public Class VehiclesFormTests
             Assert.Equal({"Save on Closing"}, answer.Captions)
         End Using
         Assert.True(form.IsDisposed)
-        Assert.Equal({"20.5"}, Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
+        Assert.Equal({"20.5"}, StandIn.Rows("SELECT DailyRate FROM dbo.CarSize WHERE SizeCode = 'C'"))
     End Sub
 
     <Fact>
@@ -278,6 +271,6 @@ Public Class VehiclesFormTests
             Assert.Contains("Concurrency violation", answer.Texts(1))
         End Using
         Assert.Equal(DataRowState.Modified, form.CarsDataSet.Vehicle.FindByInv_ID("V1").RowState)
-        Assert.Equal({"Escort"}, Rows("SELECT Model FROM dbo.Vehicle WHERE Inv_ID = 'V1'"))
+        Assert.Equal({"Escort"}, StandIn.Rows("SELECT Model FROM dbo.Vehicle WHERE Inv_ID = 'V1'"))
     End Sub
 End Class
