@@ -216,19 +216,18 @@ Public Class vehiclesForm
 
     ' Mono's grid neither ends nor drops a new vehicle itself. When the grid leaves a new vehicle
     ' that has its Inv_ID, it is ended, unless a click keeps to it or goes below it; an empty one
-    ' is dropped when a click goes above it, or when the grid moves on to its new row. The last
-    ' vehicle is made current before the grid moves on, so that moving to the new row moves to no
-    ' other vehicle on the way.
+    ' is dropped when a click goes above it, and one without an Inv_ID when the grid moves on to
+    ' its new row. The last vehicle is made current before the grid moves on, so that moving to
+    ' the new row moves to no other vehicle on the way.
     Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
         Dim grid As DataGridView = Me.VehicleDataGridView
-        If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> grid.NewRowIndex Then
+        Dim mouse As System.Drawing.Point = grid.PointToClient(Control.MousePosition)
+        Dim clickAbove As Boolean = Control.MouseButtons <> MouseButtons.None AndAlso grid.HitTest(mouse.X, mouse.Y).RowIndex < e.RowIndex
+        If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> grid.NewRowIndex AndAlso CType(Me.VehicleBindingSource(e.RowIndex), DataRowView).IsNew Then
             Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
-            Dim mouse As System.Drawing.Point = grid.PointToClient(Control.MousePosition)
-            Dim clickAbove As Boolean = Control.MouseButtons <> MouseButtons.None AndAlso grid.HitTest(mouse.X, mouse.Y).RowIndex < e.RowIndex
-            If Not vehicle.IsNew Then
-            ElseIf Not IsDBNull(vehicle("Inv_ID")) Then
-                If clickAbove Or Control.MouseButtons = MouseButtons.None Then Me.VehicleBindingSource.EndEdit()
-            ElseIf clickAbove And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
+            If Not IsDBNull(vehicle("Inv_ID")) And (clickAbove Or Control.MouseButtons = MouseButtons.None) Then
+                Me.VehicleBindingSource.EndEdit()
+            ElseIf clickAbove And isEmpty(vehicle) Then
                 grid.AllowUserToAddRows = False
                 Me.VehicleBindingSource.CancelEdit()
             End If
@@ -239,11 +238,13 @@ Public Class vehiclesForm
     Private Sub VehicleDataGridView_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowEnter
         If e.RowIndex = Me.VehicleDataGridView.NewRowIndex And e.RowIndex > 0 And e.RowIndex <= Me.VehicleBindingSource.Count Then
             Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex - 1), DataRowView)
-            If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model")) Then
-                vehicle.CancelEdit()
-            End If
+            If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then vehicle.CancelEdit()
         End If
     End Sub
+
+    Private Function isEmpty(ByVal vehicle As DataRowView) As Boolean
+        Return IsDBNull(vehicle("Inv_ID")) And IsDBNull(vehicle("Manuf_Name")) And IsDBNull(vehicle("Model"))
+    End Function
 
     ' Mono's grid moves onto its new row when the last vehicle is deleted: the new row is taken away
     ' while the Delete key deletes the selected vehicles.
