@@ -216,6 +216,7 @@ Public Class VehiclesFormTests
         Dim newRow As Integer = form.VehicleDataGridView.NewRowIndex
         TypeInGrid(newRow, 0, "V9")
         TypeInGrid(newRow, 1, "Kia")
+        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(0)
         Using answer As New MessageBoxAnswer("Yes")
             form.Close()
             Assert.Equal({"Save on Closing"}, answer.Captions)

@@ -27,10 +27,16 @@ Public Class vehiclesForm
         Dim result As DialogResult
 
         ' Mono's bindings write unchanged values back when a field loses the focus: a car size whose
-        ' values are all as they were is no change.
+        ' values are all as they were is no change; nor is the empty new vehicle that Mono's grid
+        ' starts as soon as its new row is entered.
         For Each size As DataRow In Me.CarsDataSet.CarSize.Select("", "", DataViewRowState.ModifiedCurrent)
             If Enumerable.Range(0, size.ItemArray.Length).All(Function(i) size(i).Equals(size(i, DataRowVersion.Original))) Then size.AcceptChanges()
         Next
+        Dim vehicle As DataRowView = TryCast(Me.VehicleBindingSource.Current, DataRowView)
+        If vehicle IsNot Nothing AndAlso vehicle.IsNew AndAlso isEmpty(vehicle) Then
+            Me.VehicleDataGridView.AllowUserToAddRows = False
+            vehicle.CancelEdit()
+        End If
 
         'check for changes to the DataSet
         If Me.CarsDataSet.HasChanges Then
