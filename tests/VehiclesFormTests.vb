@@ -6,7 +6,7 @@
 Public Class VehiclesFormTests
     Implements IDisposable
 
-    Private ReadOnly form As New vehiclesForm()
+    Private form As New vehiclesForm()
 
     Public Sub New()
         StandIn.Seed()
@@ -77,6 +77,8 @@ Public Class VehiclesFormTests
     <Fact>
     Public Sub BrowseCarSizes_PickingASizeCodeShowsThatSizeAndOnlyItsVehicles()
         Assert.Equal({"V1"}, GridIds())
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V8")
+        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(1).Cells(0)     ' the second of two
         form.SizeCodeComboBox.SelectedIndex = 1
         Assert.Equal("Record 2 of 2", form.recordLabel.Text)
         Assert.Equal({"Full", "30", "0.15"}, {form.SizeTextBox.Text, form.DailyRateTextBox.Text, form.MileageRateTextBox.Text})
@@ -185,6 +187,22 @@ Public Class VehiclesFormTests
         TypeInGrid(0, 1, "Ford")
         Assert.Equal({"V1", "V8", "V9"}, GridIds())
         Assert.Equal({"V1 C", "V2 F", "V8 C", "V9 C"}, (From vehicle As CarsDataSet.VehicleRow In form.CarsDataSet.Vehicle Select vehicle.Inv_ID & " " & vehicle.CarSize).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub VehiclesGrid_TheFirstCarSizeOfAnEmptyDatabaseTakesVehicles()
+        StandIn.Query("DELETE FROM dbo.Vehicle; DELETE FROM dbo.CarSize")
+        form.Dispose()
+        form = New vehiclesForm()
+        form.Show()
+        Click(form.addSaveButton)
+        Type(form.SizeCodeComboBox, "S")
+        Click(form.addSaveButton)
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "S1")
+        TypeInGrid(0, 1, "Fiat")
+        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(0)
+        Dim added As CarsDataSet.VehicleRow = form.CarsDataSet.Vehicle.FindByInv_ID("S1")
+        Assert.Equal({"Fiat", "S"}, {added.Manuf_Name, added.CarSize})
     End Sub
 
     <Fact>

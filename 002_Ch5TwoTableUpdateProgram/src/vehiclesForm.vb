@@ -27,16 +27,12 @@ Public Class vehiclesForm
         Dim result As DialogResult
 
         ' Mono's bindings write unchanged values back when a field loses the focus: a car size whose
-        ' values are all as they were is no change; nor is the empty new vehicle that Mono's grid
-        ' starts as soon as its new row is entered.
+        ' values are all as they were is no change; nor is a new vehicle that Mono's grid started
+        ' without an Inv_ID.
         For Each size As DataRow In Me.CarsDataSet.CarSize.Select("", "", DataViewRowState.ModifiedCurrent)
             If Enumerable.Range(0, size.ItemArray.Length).All(Function(i) size(i).Equals(size(i, DataRowVersion.Original))) Then size.AcceptChanges()
         Next
-        Dim vehicle As DataRowView = TryCast(Me.VehicleBindingSource.Current, DataRowView)
-        If vehicle IsNot Nothing AndAlso vehicle.IsNew AndAlso isEmpty(vehicle) Then
-            Me.VehicleDataGridView.AllowUserToAddRows = False
-            vehicle.CancelEdit()
-        End If
+        dropNewVehicle()
 
         'check for changes to the DataSet
         If Me.CarsDataSet.HasChanges Then
@@ -203,13 +199,27 @@ Public Class vehiclesForm
         With Me.CarSizeBindingSource
             ' Position is zero based, so position 0 of 5 rows shows "Record 1 of 5".
             Me.recordLabel.Text = "Record " & (.Position + 1).ToString & " of " & .Count.ToString
+            ' Mono tells the vehicle list no current change when the first car size comes in after
+            ' Load: the vehicles are asked for again, and the grid is bound to them again.
+            If .Count > 0 And Not TypeOf Me.VehicleBindingSource.List Is DataView And Me.VehicleDataGridView.DataSource IsNot Nothing Then
+                .CurrencyManager.Refresh()
+                Me.VehicleDataGridView.DataSource = Nothing
+                Me.VehicleDataGridView.DataSource = Me.VehicleBindingSource
+            End If
         End With
     End Sub
 
-    ' Mono's grid fails when the vehicle list changes under its new row, so the new row is taken
-    ' away while another car size becomes current or a vehicle is added, and given back once the
-    ' vehicle list has changed.
-    Private Sub CarSizeBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CarSizeBindingSource.CurrentChanged, VehicleBindingSource.AddingNew
+    ' Mono's grid fails when the vehicle list changes under its new row or its current vehicle, so
+    ' the new row is taken away while another car size becomes current or a vehicle is added, and
+    ' given back once the vehicle list has changed; and the first vehicle is made current before
+    ' another car size's vehicles are listed.
+    Private Sub CarSizeBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CarSizeBindingSource.CurrentChanged
+        dropNewVehicle()
+        Me.VehicleDataGridView.AllowUserToAddRows = False
+        Me.VehicleBindingSource.MoveFirst()
+    End Sub
+
+    Private Sub VehicleBindingSource_AddingNew(ByVal sender As Object, ByVal e As System.ComponentModel.AddingNewEventArgs) Handles VehicleBindingSource.AddingNew
         Me.VehicleDataGridView.AllowUserToAddRows = False
     End Sub
 
@@ -245,6 +255,16 @@ Public Class vehiclesForm
         If e.RowIndex = Me.VehicleDataGridView.NewRowIndex And e.RowIndex > 0 And e.RowIndex <= Me.VehicleBindingSource.Count Then
             Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex - 1), DataRowView)
             If vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then vehicle.CancelEdit()
+        End If
+    End Sub
+
+    ' Drops the new vehicle that Mono's grid starts as soon as its new row is entered, when no
+    ' Inv_ID has been typed into it.
+    Private Sub dropNewVehicle()
+        Dim vehicle As DataRowView = TryCast(Me.VehicleBindingSource.Current, DataRowView)
+        If vehicle IsNot Nothing AndAlso vehicle.IsNew AndAlso IsDBNull(vehicle("Inv_ID")) Then
+            Me.VehicleDataGridView.AllowUserToAddRows = False
+            vehicle.CancelEdit()
         End If
     End Sub
 
