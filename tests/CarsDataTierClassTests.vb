@@ -21,6 +21,17 @@ Public Class CarsDataTierClassTests
         tier.UpdateDataSet(data)
         Assert.Equal({"Compact C", "Mid M"}, StandIn.Rows("SELECT Size, SizeCode FROM dbo.CarSize ORDER BY SizeCode"))
         Assert.Equal({"V1 C", "V9 M"}, StandIn.Rows("SELECT Inv_ID, CarSize FROM dbo.Vehicle ORDER BY Inv_ID"))
+
+        ' each later save sends only what changed since the one before
+        Using answer As New MessageBoxAnswer("OK", "OK")
+            data.Vehicle.FindByInv_ID("V9").Delete()
+            tier.UpdateDataSet(data)
+            data.Vehicle.FindByInv_ID("V1").Model = "Fiesta"
+            tier.UpdateDataSet(data)
+            Assert.Empty(answer.Texts)
+        End Using
+        Assert.False(data.HasChanges)
+        Assert.Equal({"V1 Fiesta"}, StandIn.Rows("SELECT Inv_ID, Model FROM dbo.Vehicle"))
     End Sub
 
     <Fact>

@@ -51,6 +51,9 @@ Public Class CarsDataTierClass
                 ' Deleted vehicles go first so that car sizes they referenced can be removed in
                 ' the next step without leaving vehicles pointing at them.
                 Me.aVehicleTableAdapter.Update(aDeletedDT)
+                ' Update accepts the copy's rows only: the data set's own deleted vehicles are
+                ' accepted too, so that the next save does not delete them again.
+                Array.ForEach(aDataSet.Vehicle.Select("", "", System.Data.DataViewRowState.Deleted), Sub(row) row.AcceptChanges())
             End If
 
             ' update car size table
@@ -62,8 +65,9 @@ Public Class CarsDataTierClass
             If aDataSet.Vehicle.GetChanges(System.Data.DataRowState.Added Or System.Data.DataRowState.Modified) IsNot Nothing Then
                 aInsertUpdateDT = aDataSet.Vehicle.GetChanges(System.Data.DataRowState.Added Or System.Data.DataRowState.Modified)
                 ' New and changed vehicles go last so that any car size they refer to is already
-                ' saved.
+                ' saved; then the data set's own vehicles are accepted, as the copy's were.
                 Me.aVehicleTableAdapter.Update(aInsertUpdateDT)
+                aDataSet.Vehicle.AcceptChanges()
             End If
         Catch ex As System.Exception
             ' any errors
