@@ -18,10 +18,12 @@ Public Class VehiclesFormTests
     End Sub
 
     ''' <summary>
-    ''' Types into a field: it takes the focus, and is validated when the focus moves on.
+    ''' Types into a field: it takes the focus, and is validated when the focus moves on. Keys go to
+    ''' a combo box's own text box, and pick no item of its list.
     ''' </summary>
     Private Shared Sub Type(ByVal field As Control, ByVal text As String)
         field.Focus()
+        If TypeOf field Is ComboBox Then field = CType(GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(field), Control)
         field.Text = text
     End Sub
 
@@ -89,10 +91,16 @@ Public Class VehiclesFormTests
     Public Sub AddCarSize_SaveEndsTheNewRowIntoTheDataSet()
         Click(form.addSaveButton)
         Assert.True(Writable())
-        Type(form.SizeCodeComboBox, "M")
+        Type(form.SizeCodeComboBox, "C")
         Type(form.SizeTextBox, "Mid")
         Type(form.DailyRateTextBox, "25")
         Type(form.MileageRateTextBox, "0.12")
+        Using answer As New MessageBoxAnswer("OK")      ' a size code that is taken
+            Click(form.addSaveButton)
+            Assert.Contains("unique", answer.Texts.Single())
+        End Using
+        Assert.True(Writable())
+        Type(form.SizeCodeComboBox, "M")
         Click(form.addSaveButton)
         Assert.True(Browsing())
         Assert.Equal("Record 3 of 3", form.recordLabel.Text)

@@ -173,7 +173,14 @@ Public Class vehiclesForm
             Me.addSaveButton.Text = "&Save"
         Else
             'end the edits in the CarSize table
-            Me.CarSizeBindingSource.EndEdit()       'add new record to data table and save to memory
+            Try
+                Me.CarSizeBindingSource.EndEdit()   'add new record to data table and save to memory
+            Catch ex As Exception
+                ' A size code that is empty or taken is refused; the add or edit state stays, so that
+                ' the entries can be corrected or cancelled.
+                MessageBox.Show(ex.Message, "Saving", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End Try
 
             'switch the write status of the combobox and text boxes
             Me.addBoolean = False
