@@ -230,6 +230,18 @@ Public Class VehiclesFormTests
     End Sub
 
     <Fact>
+    Public Sub SaveOnClosing_AnAddOrEditNotYetSavedIsAChange()
+        Click(form.addSaveButton)
+        Type(form.SizeCodeComboBox, "M")
+        Type(form.SizeTextBox, "Mid")
+        Using answer As New MessageBoxAnswer("Yes")
+            form.Close()
+            Assert.Equal({"Save on Closing"}, answer.Captions)
+        End Using
+        Assert.Equal({"Mid M"}, StandIn.Rows("SELECT Size, SizeCode FROM dbo.CarSize WHERE SizeCode = 'M'"))
+    End Sub
+
+    <Fact>
     Public Sub SaveOnClosing_DeletedSizesVehiclesGoFirstAndNewSizesBeforeTheirVehicles()
         Using answer As New MessageBoxAnswer("Yes")
             form.SizeCodeComboBox.SelectedIndex = 1
@@ -297,7 +309,30 @@ Public Class VehiclesFormTests
             Assert.Equal({"Save on Closing", "Database Update Error"}, answer.Captions)
             Assert.Contains("Concurrency violation", answer.Texts(1))
         End Using
+        Assert.True(form.Visible)
         Assert.Equal(DataRowState.Modified, form.CarsDataSet.Vehicle.FindByInv_ID("V1").RowState)
         Assert.Equal({"Escort"}, StandIn.Rows("SELECT Model FROM dbo.Vehicle WHERE Inv_ID = 'V1'"))
+    End Sub
+
+    <Fact>
+    Public Sub SaveOnClosing_AfterAnErrorTheNextTrySendsOnlyWhatIsNotSaved()
+        StandIn.Query("INSERT INTO dbo.Vehicle VALUES ('V3', 'Kia', 'Rio', 'C')")      ' by another user
+        Using answer As New MessageBoxAnswer("Yes")
+            form.SizeCodeComboBox.SelectedIndex = 1
+            Click(form.deleteCancelButton)
+        End Using
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V3")
+        form.VehicleDataGridView.CurrentCell = form.VehicleDataGridView.Rows(form.VehicleDataGridView.NewRowIndex).Cells(0)
+        Using answer As New MessageBoxAnswer("Yes", "OK")
+            form.Close()
+            Assert.Equal({"Save on Closing", "Database Update Error"}, answer.Captions)
+        End Using
+        TypeInGrid(1, 0, "V4")
+        Using answer As New MessageBoxAnswer("Yes", "OK")
+            form.Close()
+            Assert.Equal({"Save on Closing"}, answer.Captions)
+        End Using
+        Assert.Equal({"C"}, StandIn.Rows("SELECT SizeCode FROM dbo.CarSize"))
+        Assert.Equal({"V1", "V3", "V4"}, StandIn.Rows("SELECT Inv_ID FROM dbo.Vehicle ORDER BY Inv_ID"))
     End Sub
 End Class

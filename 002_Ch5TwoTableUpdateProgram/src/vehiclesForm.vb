@@ -26,6 +26,18 @@ Public Class vehiclesForm
         'and makes a call to a method saveAllChanges() to save all changes to both tables
         Dim result As DialogResult
 
+        ' An add or edit that is not saved yet is ended as a click on Save ends it, the focus moving
+        ' to the button first, so that it counts as a change; one that Save refuses keeps the
+        ' window open.
+        If addBoolean Or editBoolean Then
+            Me.addSaveButton.Focus()
+            addSaveButton_Click(sender, e)
+        End If
+        If addBoolean Or editBoolean Then
+            e.Cancel = True
+            Exit Sub
+        End If
+
         ' Mono's bindings write unchanged values back when a field loses the focus: a car size whose
         ' values are all as they were is no change; nor is a new vehicle that Mono's grid started
         ' without an Inv_ID.
@@ -42,7 +54,8 @@ Public Class vehiclesForm
                                     MessageBoxDefaultButton.Button1)
             ' No closes the form and drops the changes; Cancel keeps it open.
             If result = DialogResult.Yes Then
-                saveAllChanges()     'Save changes and allow form to close
+                saveAllChanges()     'Save changes and allow form to close, unless they could not be saved
+                e.Cancel = Me.closingBoolean
             ElseIf result = DialogResult.Cancel Then
                 e.Cancel = True      'Do not allow form to close
             End If
@@ -113,8 +126,8 @@ Public Class vehiclesForm
              MessageBoxDefaultButton.Button2)
             ' RemoveCurrent only marks the row deleted in the dataset; the database changes when
             ' changes are saved on closing. The label is refreshed by hand because the record
-            ' count has changed.
-            If result = Windows.Forms.DialogResult.Yes Then
+            ' count has changed. With no car size left there is no current one to remove.
+            If result = Windows.Forms.DialogResult.Yes And Me.CarSizeBindingSource.Count > 0 Then
                 'remove the current car size record
                 Me.CarSizeBindingSource.RemoveCurrent()
 
@@ -314,6 +327,9 @@ Public Class vehiclesForm
                 If Not (Me.CarsDataSet.Vehicle.GetChanges(DataRowState.Deleted) Is Nothing) Then
                     deleteTable = Me.CarsDataSet.Vehicle.GetChanges(DataRowState.Deleted)
                     Me.VehicleTableAdapter.Update(deleteTable)
+                    ' Update accepts the copy's rows only: the data set's own deleted vehicles are
+                    ' accepted too, so that a save tried again after an error does not delete them again.
+                    Array.ForEach(Me.CarsDataSet.Vehicle.Select("", "", DataViewRowState.Deleted), Sub(row) row.AcceptChanges())
                 End If
 
                 'update code for the parent CarSize table
@@ -332,9 +348,12 @@ Public Class vehiclesForm
 
                 'all updates saved - so clear dataSet change log.
                 Me.CarsDataSet.AcceptChanges()
+                Me.closingBoolean = False
             Catch ex As Exception
-                ' On failure AcceptChanges is skipped, so the rows stay marked as changed.
+                ' On failure AcceptChanges is skipped, so the rows stay marked as changed, and the
+                ' window stays open with them.
                 MessageBox.Show(ex.Message, "Database Update Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Me.closingBoolean = True
             End Try
         End If
     End Sub
