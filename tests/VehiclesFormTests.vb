@@ -238,6 +238,7 @@ Public Class VehiclesFormTests
             form.Close()
             Assert.Equal({"Save on Closing"}, answer.Captions)
         End Using
+        Assert.True(form.IsDisposed)
         Assert.Equal({"Mid M"}, StandIn.Rows("SELECT Size, SizeCode FROM dbo.CarSize WHERE SizeCode = 'M'"))
     End Sub
 

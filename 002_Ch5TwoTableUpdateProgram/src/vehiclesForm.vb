@@ -55,7 +55,7 @@ Public Class vehiclesForm
             ' No closes the form and drops the changes; Cancel keeps it open.
             If result = DialogResult.Yes Then
                 saveAllChanges()     'Save changes and allow form to close, unless they could not be saved
-                e.Cancel = Me.closingBoolean
+                If Me.closingBoolean Then e.Cancel = True
             ElseIf result = DialogResult.Cancel Then
                 e.Cancel = True      'Do not allow form to close
             End If
@@ -71,6 +71,14 @@ Public Class vehiclesForm
         Me.CarSizeTableAdapter.Fill(Me.CarsDataSet.CarSize)
         Me.VehicleTableAdapter.Fill(Me.CarsDataSet.Vehicle)
         Me.VehicleDataGridView.DataSource = Me.VehicleBindingSource
+        AddHandler Me.DailyRateTextBox.DataBindings.Item("Text").Parse, AddressOf rateBinding_Parse
+        AddHandler Me.MileageRateTextBox.DataBindings.Item("Text").Parse, AddressOf rateBinding_Parse
+    End Sub
+
+    ' Mono parses an empty rate as a number and fails, and then no field can be left and the window
+    ' not closed while a car size without a rate is shown: an empty rate is written as no rate.
+    Private Sub rateBinding_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs)
+        If CStr(e.Value) = "" Then e.Value = DBNull.Value
     End Sub
     ''' <summary>
     ''' The combo box is left out here; its input is set in readyComboBoxBinding.
