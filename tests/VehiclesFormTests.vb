@@ -41,6 +41,23 @@ Public Class VehiclesFormTests
         grid.EndEdit()
     End Sub
 
+    ''' <summary>
+    ''' Clicks a cell of the grid: the pointer moves onto it, and the left button is down while the
+    ''' grid takes the click.
+    ''' </summary>
+    Private Sub ClickInGrid(ByVal row As Integer, ByVal column As Integer)
+        Dim grid As DataGridView = form.VehicleDataGridView
+        Dim cell As Drawing.Rectangle = grid.GetCellDisplayRectangle(column, row, False)
+        Dim point As New Drawing.Point(cell.X + 5, cell.Y + 5)
+        Dim buttons As Reflection.FieldInfo = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MouseState", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
+        Dim events As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Cursor.Position = grid.PointToScreen(point)
+        buttons.SetValue(Nothing, MouseButtons.Left)
+        GetType(DataGridView).GetMethod("OnMouseDown", events).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0)})
+        buttons.SetValue(Nothing, MouseButtons.None)
+        GetType(DataGridView).GetMethod("OnMouseUp", events).Invoke(grid, New Object() {New MouseEventArgs(MouseButtons.Left, 1, point.X, point.Y, 0)})
+    End Sub
+
     Private Sub PressKey(ByVal control As Control, ByVal key As Keys)
         Dim method As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         method.Invoke(control, New Object() {New KeyEventArgs(key)})
@@ -195,6 +212,13 @@ Public Class VehiclesFormTests
         TypeInGrid(0, 1, "Ford")
         Assert.Equal({"V1", "V8", "V9"}, GridIds())
         Assert.Equal({"V1 C", "V2 F", "V8 C", "V9 C"}, (From vehicle As CarsDataSet.VehicleRow In form.CarsDataSet.Vehicle Select vehicle.Inv_ID & " " & vehicle.CarSize).ToArray())
+
+        ' a click on the new row below a new vehicle, then Up from the one begun there
+        TypeInGrid(form.VehicleDataGridView.NewRowIndex, 0, "V7")
+        ClickInGrid(form.VehicleDataGridView.NewRowIndex, 0)
+        PressKey(form.VehicleDataGridView, Keys.Up)
+        Assert.Equal({"V1", "V8", "V9", "V7"}, GridIds())
+        Assert.Equal(5, form.CarsDataSet.Vehicle.Count)
     End Sub
 
     <Fact>

@@ -259,17 +259,17 @@ Public Class vehiclesForm
     End Sub
 
     ' Mono's grid neither ends nor drops a new vehicle itself. When the grid leaves a new vehicle
-    ' that has its Inv_ID, it is ended, unless a click keeps to it or goes below it; an empty one
-    ' is dropped when a click goes above it, and one without an Inv_ID when the grid moves on to
-    ' its new row. The last vehicle is made current before the grid moves on, so that moving to
-    ' the new row moves to no other vehicle on the way.
+    ' that has its Inv_ID, it is ended, unless a click keeps to it: a click on the new row below
+    ' would cancel it. An empty one is dropped when a click goes above it, and one without an
+    ' Inv_ID when the grid moves on to its new row. The last vehicle is made current before the
+    ' grid moves on, so that moving to the new row moves to no other vehicle on the way.
     Private Sub VehicleDataGridView_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles VehicleDataGridView.RowLeave
         Dim grid As DataGridView = Me.VehicleDataGridView
         Dim mouse As System.Drawing.Point = grid.PointToClient(Control.MousePosition)
         Dim clickAbove As Boolean = Control.MouseButtons <> MouseButtons.None AndAlso grid.HitTest(mouse.X, mouse.Y).RowIndex < e.RowIndex
         If e.RowIndex < Me.VehicleBindingSource.Count And e.RowIndex <> grid.NewRowIndex AndAlso CType(Me.VehicleBindingSource(e.RowIndex), DataRowView).IsNew Then
             Dim vehicle As DataRowView = CType(Me.VehicleBindingSource(e.RowIndex), DataRowView)
-            If Not IsDBNull(vehicle("Inv_ID")) And (clickAbove Or Control.MouseButtons = MouseButtons.None) Then
+            If Not IsDBNull(vehicle("Inv_ID")) And (Control.MouseButtons = MouseButtons.None OrElse grid.HitTest(mouse.X, mouse.Y).RowIndex <> e.RowIndex) Then
                 Me.VehicleBindingSource.EndEdit()
             ElseIf clickAbove And isEmpty(vehicle) Then
                 grid.AllowUserToAddRows = False
@@ -301,9 +301,11 @@ Public Class vehiclesForm
     End Function
 
     ' Mono's grid moves onto its new row when the last vehicle is deleted: the new row is taken away
-    ' while the Delete key deletes the selected vehicles.
+    ' while the Delete key deletes the selected vehicles. Up would end the new vehicle that Mono's
+    ' grid started on its new row, and fail when it has no Inv_ID: it is dropped first.
     Private Sub VehicleDataGridView_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles VehicleDataGridView.KeyDown
         If e.KeyData = Keys.Delete And Me.VehicleDataGridView.SelectedRows.Count > 0 Then Me.VehicleDataGridView.AllowUserToAddRows = False
+        If e.KeyData = Keys.Up Then dropNewVehicle()
     End Sub
 
     Private Sub saveAllChanges()
