@@ -75,8 +75,8 @@ Public Class vehiclesForm
         AddHandler Me.MileageRateTextBox.DataBindings.Item("Text").Parse, AddressOf rateBinding_Parse
     End Sub
 
-    ' Mono parses an empty rate as a number and fails, and then no field can be left and the window
-    ' not closed while a car size without a rate is shown: an empty rate is written as no rate.
+    ' Mono parses an empty rate as a number and fails: the empty rate field could not be left, nor
+    ' the window closed while a car size without a rate is shown. An empty rate is written as no rate.
     Private Sub rateBinding_Parse(ByVal sender As Object, ByVal e As ConvertEventArgs)
         If CStr(e.Value) = "" Then e.Value = DBNull.Value
     End Sub
@@ -197,8 +197,8 @@ Public Class vehiclesForm
             Try
                 Me.CarSizeBindingSource.EndEdit()   'add new record to data table and save to memory
             Catch ex As Exception
-                ' A size code that is empty or taken is refused; the add or edit state stays, so that
-                ' the entries can be corrected or cancelled.
+                ' A size code that is missing or already taken is refused; the add or edit state
+                ' stays, so that the entries can be corrected or cancelled.
                 MessageBox.Show(ex.Message, "Saving", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try
