@@ -32,10 +32,10 @@ Public Class vehiclesForm
         If addBoolean Or editBoolean Then
             Me.addSaveButton.Focus()
             addSaveButton_Click(sender, e)
-        End If
-        If addBoolean Or editBoolean Then
-            e.Cancel = True
-            Exit Sub
+            If addBoolean Or editBoolean Then       'Save refused it
+                e.Cancel = True
+                Exit Sub
+            End If
         End If
 
         ' Mono's bindings write unchanged values back when a field loses the focus: a car size whose
