@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 10: the car size table adapter's calls against the stand-in.
+''' The car size table adapter's calls against the stand-in.
 ''' </summary>
 <Collection("Database")>
 Public Class CarSizeTableAdapterTests

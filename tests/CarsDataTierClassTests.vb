@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 9: the data tier class against the stand-in.
+''' The data tier class against the stand-in.
 ''' </summary>
 <Collection("Database")>
 Public Class CarsDataTierClassTests

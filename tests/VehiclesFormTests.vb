@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 1 to 8: the Vehicles window as the program makes it, against the stand-in, driven as a
+''' The Vehicles window as the program makes it, against the stand-in, driven as a
 ''' user drives it.
 ''' </summary>
 <Collection("Database")>

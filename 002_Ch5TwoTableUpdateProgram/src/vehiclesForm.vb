@@ -115,7 +115,7 @@ Public Class vehiclesForm
         End If
     End Sub
 
-    Private Sub PhoneComboBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SizeCodeComboBox.KeyDown
+    Private Sub SizeCodeComboBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SizeCodeComboBox.KeyDown
         'reset combo box to selected item on pressing ESC in add or edit states
         If (addBoolean Or editBoolean) And e.KeyData = Keys.Escape Then
             ' In add or edit state the button caption is "&Cancel", so this takes the cancel
